@@ -373,55 +373,6 @@ Partial Class OP_OPVisitEntrySearch
                 grdPatients.Columns(11).Visible = False
             End If
 
-            If ptEid.Checked Then
-                grdPatients.Columns(12).Visible = True
-            Else
-                grdPatients.Columns(12).Visible = False
-            End If
-
-            If ptBg.Checked Then
-                grdPatients.Columns(13).Visible = True
-            Else
-                grdPatients.Columns(13).Visible = False
-            End If
-
-            If ptOcu.Checked Then
-                grdPatients.Columns(14).Visible = True
-            Else
-                grdPatients.Columns(14).Visible = False
-            End If
-
-            If ptRelg.Checked Then
-                grdPatients.Columns(15).Visible = True
-            Else
-                grdPatients.Columns(15).Visible = False
-            End If
-
-            If ptReg.Checked Then
-                grdPatients.Columns(16).Visible = True
-            Else
-                grdPatients.Columns(16).Visible = False
-            End If
-
-            If ptLasdoc.Checked Then
-                grdPatients.Columns(17).Visible = True
-            Else
-                grdPatients.Columns(17).Visible = False
-            End If
-
-            If ptOrg.Checked Then
-                grdPatients.Columns(18).Visible = True
-            Else
-                grdPatients.Columns(18).Visible = False
-            End If
-
-
-            If chkGuardian.Checked Then
-                grdPatients.Columns(19).Visible = True
-            Else
-                grdPatients.Columns(19).Visible = False
-            End If
-
             ShowMessage("", True)
             SearchPatient()
 
@@ -441,8 +392,8 @@ Partial Class OP_OPVisitEntrySearch
             Response.ContentType = "application/vnd.ms-excel"
             Dim sw As New StringWriter()
             Dim hw As New HtmlTextWriter(sw)
-            SearchPatient()
             grdPatients.AllowPaging = False
+            SearchPatient()
             grdPatients.RenderControl(hw)
             Response.Output.Write(sw.ToString())
             Response.Flush()

@@ -10,6 +10,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class op_opvisitentrysearch_aspx
         Inherits Global.OP_OPVisitEntrySearch
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
@@ -1694,7 +1695,7 @@ Namespace ASP
             divdemmy = ctrl
             ctrl.ID = "divdemmy"
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "ToolDiv")
-            CType(ctrl, IAttributeAccessor).SetAttribute("style", "height: 27px; position: fixed;" & vbCrLf & "                bottom: -4px; left: 0px; width: 100%; padding: 10px; margin-top: 12px; height: 20px;" & vbCrLf & "                display: none;")
+            CType(ctrl, IAttributeAccessor).SetAttribute("style", "position: fixed;" & vbCrLf & "                bottom: -4px; left: 0px; width: 100%; padding: 10px; margin-top: 12px; height: 20px;" & vbCrLf & "                display: none;")
             Dim parser As IParserAccessor = CType(ctrl, IParserAccessor)
             parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                "))
             Dim buttonList As HtmlGenericControl = Me.__BuildControlbtnDiv()
@@ -1728,6 +1729,7 @@ Namespace ASP
         <DebuggerNonUserCode()>
         Private Sub __BuildControlTree(ByVal __ctrl As op_opvisitentrysearch_aspx)
             Me.InitializeCulture()
+            __ctrl.EnableEventValidation = False
             Dim parser As IParserAccessor = CType(__ctrl, IParserAccessor)
             parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(3660, 15445, True))
             Dim form As HtmlForm = Me.__BuildControlfrmPatientSearch()

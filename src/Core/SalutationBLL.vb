@@ -1,0 +1,4 @@
+Namespace Datamate.Mediware.CAS.Core
+    Public Class SalutationBLL
+    End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace Datamate.Mediware.CAS.Domain
+    Public Class HospitalSettingsDto
+        Public Property PatientNumberLength As Integer
+    End Class
+End Namespace
