@@ -7,14 +7,14 @@ ROOT=$PWD RUN=$PWD/.run
 mkdir -p "$RUN/nginx"
 dotnet build src/App.vbproj -nologo -v q
 
-# PostgreSQL, as the postgres user, data kept in .run/pg
-if [ ! -d "$RUN/pg" ]; then
-    install -d -o postgres "$RUN/pg"
-    su postgres -s /bin/sh -c "initdb -D '$RUN/pg' -A trust -U postgres" > "$RUN/initdb.log"
+# PostgreSQL, as the postgres user, its data in PGDATA
+PGDATA=${PGDATA:-/var/lib/postgresql/opvisit-search}
+if [ ! -d "$PGDATA" ]; then
+    install -d -o postgres "$PGDATA"
+    su postgres -s /bin/sh -c "initdb -D '$PGDATA' -A trust -U postgres" > "$RUN/initdb.log"
 fi
-chown postgres "$RUN"
-su postgres -s /bin/sh -c "pg_ctl -D '$RUN/pg' status" > /dev/null ||
-    su postgres -s /bin/sh -c "pg_ctl -D '$RUN/pg' -w -l '$RUN/pg.log' -o '-h 127.0.0.1 -p 5433 -k /tmp' start" > /dev/null
+su postgres -s /bin/sh -c "pg_ctl -D '$PGDATA' status" > /dev/null ||
+    su postgres -s /bin/sh -c "pg_ctl -D '$PGDATA' -w -l '$PGDATA/server.log' -o '-h 127.0.0.1 -p 5433 -k /tmp' start" > /dev/null
 psql -h 127.0.0.1 -p 5433 -U postgres -tAc "SELECT 1 FROM pg_database WHERE datname = 'hospital'" | grep -q 1 ||
     psql -h 127.0.0.1 -p 5433 -U postgres -qc "CREATE DATABASE hospital"
 psql -h 127.0.0.1 -p 5433 -U postgres -d hospital -q -v ON_ERROR_STOP=1 -f src/App_Data/Schema.sql
@@ -52,7 +52,7 @@ CONF
 [ -f "$RUN/nginx.pid" ] && kill "$(cat "$RUN/nginx.pid")" 2> /dev/null && sleep 1
 nginx -c "$RUN/nginx.conf"
 for i in $(seq 60); do
-    curl -s -o /dev/null http://127.0.0.1:8080/Login.aspx && break
+    curl -sf -o /dev/null http://127.0.0.1:8080/Login.aspx && break
     sleep 1
 done
 echo "Started: http://127.0.0.1:8080/OP/OPVisitEntrySearch.aspx"
