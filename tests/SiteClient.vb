@@ -61,7 +61,7 @@ Public Class SiteClient
         Return fields
     End Function
 
-    Public Shared Function TagAttributes(ByVal tag As String) As Dictionary(Of String, String)
+    Private Shared Function TagAttributes(ByVal tag As String) As Dictionary(Of String, String)
         Dim attributes As New Dictionary(Of String, String)
         For Each attribute As Match In Regex.Matches(tag, "([\w-]+)=""([^""]*)""")
             If Not attributes.ContainsKey(attribute.Groups(1).Value.ToLowerInvariant()) Then
