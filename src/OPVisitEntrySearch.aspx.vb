@@ -42,6 +42,7 @@ Partial Class OP_OPVisitEntrySearch
         grdPatients.Columns(7).Visible = True
         grdPatients.Columns(8).Visible = True
         grdPatients.Columns(9).Visible = True
+        grdPatients.Columns(10).Visible = True
         RunScript(" SetDate();")
     End Sub
 
